@@ -24,32 +24,6 @@ Partial Public Class TargetSetDet
         Next
     End Function
 
-    Private Function color_to_rgb(ByVal cor_list As List(Of hex_rgb)) As Color
-        Dim r As Integer = 0
-        Dim g As Integer = 0
-        Dim b As Integer = 0
-
-        For Each cor In cor_list
-            ' For each channel, the last entry that passes this test wins, and a channel that no
-            ' entry sets stays 0. An empty list gives black.
-            If cor.r <> Nothing Then
-                r = cor.r
-            End If
-
-            If cor.g <> Nothing Then
-                g = cor.g
-            End If
-
-            If cor.b <> Nothing Then
-                b = cor.b
-            End If
-        Next
-
-        ' Each channel has to be in the range 0 to 255, or Color.FromArgb throws
-        ' ArgumentException.
-        color_to_rgb = Color.FromArgb(r, g, b)
-    End Function
-
     Private Sub Barra_SelectedPageChanged(sender As Object, e As EventArgs) Handles Barra.SelectedPageChanged
 
 

@@ -7,11 +7,6 @@ Imports Telerik.WinControls.UI
 Partial Public Class TargetSetDet
     Inherits System.Windows.Forms.UserControl
 
-    Public Property Public_machine As String
-    Public Property Public_targetset As String
-    Public Property Public_machineType As String
-    Public Property Public_screening As String
-
     Private Sub ListBox_Table_SCMYK_ItemCheckedChanged(ByVal sender As Object, ByVal e As ListViewItemEventArgs) Handles _
         ListBox_Table_C.ItemCheckedChanged, ListBox_Table_M.ItemCheckedChanged, ListBox_Table_Y.ItemCheckedChanged,
         ListBox_Table_K.ItemCheckedChanged
@@ -299,8 +294,8 @@ Partial Public Class TargetSetDet
         ' earlier one.
         couch_export.export_ID = Guid.NewGuid
         couch_export.export_version = 1
-        ' These *_value fields are separate from the same-named auto properties used for the
-        ' export path. Setting one does not set the other.
+        ' These *_value fields back the Public_* properties used for the export path, so both
+        ' give the same values.
         couch_export.targetset_key = Public_targetset_value
         couch_export.screening = Public_screening_value
         couch_export.method = Public_Method_value
