@@ -222,9 +222,11 @@ Partial Public Class TargetSetDet
 
         Dim lab_M As New Lab
         If _color_name = "Black" Then
-            lab_M.l = Public_black_M_target_LAB(0).l
-            lab_M.a = Public_black_M_target_LAB(1).a
-            lab_M.b = Public_black_M_target_LAB(2).b
+            If Public_black_M_exists = True Then
+                lab_M.l = Public_black_M_target_LAB(0).l
+                lab_M.a = Public_black_M_target_LAB(1).a
+                lab_M.b = Public_black_M_target_LAB(2).b
+            End If
         ElseIf _color_name = "Cyan" Then
             ' Without a measurement the measured Lab is exported as 0, 0, 0. With one, the list
             ' needs at least three entries, read as for the target Lab.

@@ -83,6 +83,14 @@ Public Module translation
         {"timestamp_export", {"Exported", "Exportado"}},
         {"timestamp_measure_export", {"Measured", "Medido"}},
         {"currentCalibrationType_desc", {"Old calibration", "Calibração antiga"}},
+        {"cal_old", {"Old calibration", "Calibração antiga"}},
+        {"cal_new", {"New calibration", "Calibração nova"}},
+        {"error_targetset_not_found", {"The target set is not in the database.", "O conjunto alvo não está na base de dados."}},
+        {"error_reading_database", {"Error reading the database.", "Erro ao ler a base de dados."}},
+        {"YT", {"Target", "Alvo"}},
+        {"YM", {"Measured", "Medido"}},
+        {"YCTP_IN", {"Old calibration", "Calibração antiga"}},
+        {"YCTP_OUT", {"New calibration", "Calibração nova"}},
         {"comments", {"Comments", "Comentários"}}
     }
 

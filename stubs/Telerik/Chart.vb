@@ -12,7 +12,7 @@ Namespace UI
         Public Property DataSource As DataTable
         ''' <summary>Column of the X values (numbers; other values are placed by row order).</summary>
         Public Property CategoryMember As String
-        ''' <summary>Column of the Y values; rows holding DBNull are skipped.</summary>
+        ''' <summary>Column of the Y values; rows holding DBNull or NaN are skipped.</summary>
         Public Property ValueMember As String
         Public Property BorderColor As Color = Color.Black
         Public Property BorderWidth As Single = 2
@@ -73,7 +73,7 @@ Namespace UI
                 Dim pts As New List(Of PointF)
                 For Each r As DataRowView In s.DataSource.DefaultView
                     Dim c = r(s.CategoryMember), v = r(s.ValueMember)
-                    If Not IsDBNull(v) AndAlso Not IsDBNull(c) Then pts.Add(New PointF(If(IsNumeric(c), CSng(c), pts.Count), CSng(v)))
+                    If Not IsDBNull(v) AndAlso Not IsDBNull(c) AndAlso Not Double.IsNaN(v) Then pts.Add(New PointF(If(IsNumeric(c), CSng(c), pts.Count), CSng(v)))
                 Next
                 lines.Add(New KeyValuePair(Of LineSeries, List(Of PointF))(s, pts))
             Next
