@@ -37,7 +37,7 @@ Partial Class Main
         Me.panel_top.Controls.Add(Me.btn_settings)
         Me.panel_top.Dock = System.Windows.Forms.DockStyle.Top
         Me.panel_top.Name = "panel_top"
-        Me.panel_top.Size = New System.Drawing.Size(1280, 48)
+        Me.panel_top.Size = New System.Drawing.Size(1150, 48)
         Me.panel_top.TabIndex = 0
         '
         'Label_Top_Panel
@@ -52,7 +52,7 @@ Partial Class Main
         'btn_reports
         '
         Me.btn_reports.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
-        Me.btn_reports.Location = New System.Drawing.Point(880, 8)
+        Me.btn_reports.Location = New System.Drawing.Point(750, 8)
         Me.btn_reports.Name = "btn_reports"
         Me.btn_reports.Size = New System.Drawing.Size(120, 32)
         Me.btn_reports.TabIndex = 1
@@ -61,7 +61,7 @@ Partial Class Main
         'btn_history
         '
         Me.btn_history.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
-        Me.btn_history.Location = New System.Drawing.Point(1010, 8)
+        Me.btn_history.Location = New System.Drawing.Point(880, 8)
         Me.btn_history.Name = "btn_history"
         Me.btn_history.Size = New System.Drawing.Size(120, 32)
         Me.btn_history.TabIndex = 2
@@ -70,7 +70,7 @@ Partial Class Main
         'btn_settings
         '
         Me.btn_settings.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
-        Me.btn_settings.Location = New System.Drawing.Point(1140, 8)
+        Me.btn_settings.Location = New System.Drawing.Point(1010, 8)
         Me.btn_settings.Name = "btn_settings"
         Me.btn_settings.Size = New System.Drawing.Size(120, 32)
         Me.btn_settings.TabIndex = 3
@@ -86,7 +86,7 @@ Partial Class Main
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1280, 800)
+        Me.ClientSize = New System.Drawing.Size(1150, 720)
         Me.Controls.Add(Me.Panel_central)
         Me.Controls.Add(Me.panel_top)
         Me.Name = "Main"

@@ -53,6 +53,7 @@ Public Class Main
     ''' </summary>
     Public Sub ir_para_settings()
         If Login.ShowDialog() = DialogResult.OK Then
+            Label_Top_Panel.Text = "| " & trans("settings")
             mostrar(New Settings)
         End If
     End Sub
