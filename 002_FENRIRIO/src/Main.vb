@@ -1,5 +1,3 @@
-Imports Telerik.WinControls.Enumerations
-
 Public Class Main
 
     ''' <summary>

@@ -1,6 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports Telerik.WinControls.UI
-
 Partial Public Module functions
 
     Public Function color_to_rgb(ByVal cor_list As List(Of hex_rgb)) As Color

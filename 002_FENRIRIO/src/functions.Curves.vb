@@ -1,7 +1,3 @@
-Imports Newtonsoft.Json
-Imports Newtonsoft.Json.Linq
-Imports MathNet.Numerics
-
 Partial Public Module functions
 
     ''' <summary>
@@ -256,8 +252,8 @@ Partial Public Module functions
                 ctp_in.Add(linha("YCTP_IN"))
             Next
 
-            Dim medida_inversa = Interpolate.Linear(ym, xs)
-            Dim calibracao_antiga = Interpolate.Linear(xs, ctp_in)
+            Dim medida_inversa = MathNet.Numerics.Interpolate.Linear(ym, xs)
+            Dim calibracao_antiga = MathNet.Numerics.Interpolate.Linear(xs, ctp_in)
             For Each linha As DataRow In tabela.Rows
                 Dim x As Double = linha("X")
                 If CBool(tabela.ExtendedProperties("medido")) And x > 0 And x < 100 Then

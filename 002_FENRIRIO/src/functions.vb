@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Net
-
-Imports Newtonsoft.Json.Linq
-
 Partial Public Module functions
 
     ''' <summary>

@@ -1,7 +1,3 @@
-Imports Newtonsoft.Json
-Imports Newtonsoft.Json.Linq
-Imports Telerik.WinControls.Enumerations
-
 ''' <summary>
 ''' One test a job, each started from Main as the program starts it, against the running server.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports Newtonsoft.Json
-
 ''' <summary>
 ''' The rules, branches and error paths that the jobs rest on.
 ''' </summary>

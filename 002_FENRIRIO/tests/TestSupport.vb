@@ -1,7 +1,3 @@
-Imports System.Net
-Imports System.Reflection
-Imports Newtonsoft.Json.Linq
-
 ''' <summary>
 ''' Test helpers: the CouchDB replacement that test.sh starts, jobs of their own in it, and the
 ''' program's windows driven on the test's thread as a user would.

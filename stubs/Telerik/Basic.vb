@@ -1,7 +1,5 @@
 ' Stand-in for Telerik UI for WinForms, an outside library that cannot be had here.
 ' Written from the project's calls, over plain System.Windows.Forms controls.
-Imports System.ComponentModel
-Imports Telerik.WinControls.Enumerations
 
 Namespace Enumerations
     Public Enum ToggleState

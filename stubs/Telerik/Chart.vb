@@ -1,7 +1,5 @@
 ' Stand-in for Telerik UI for WinForms, an outside library that cannot be had here.
 ' Written from the project's calls; the chart draws its line series itself with GDI+.
-Imports System.Collections.ObjectModel
-Imports System.Drawing.Drawing2D
 
 Namespace UI
     Public Class LineSeries

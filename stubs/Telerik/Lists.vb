@@ -1,6 +1,5 @@
 ' Stand-in for Telerik UI for WinForms, an outside library that cannot be had here.
 ' Written from the project's calls, over plain System.Windows.Forms controls.
-Imports Telerik.WinControls.Enumerations
 
 Namespace UI.Data
     Public Class PositionChangedEventArgs
