@@ -93,8 +93,8 @@ Public Class Dashboard
                 For Each targetset As Targetsets In targetsets_list
                     If targetset.targetset_key = targetset_value Then
                         Dim screening As String = targetset.screening
-                        Dim timestamp_value As DateTime
-                        Dim method As String
+                        Dim timestamp_value As DateTime = Nothing
+                        Dim method As String = ""
                         For Each export As Exports In exportslist
                             ' If several exports match this target set, press and screening, the
                             ' last one in the list supplies the date and method.

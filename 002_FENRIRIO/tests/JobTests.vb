@@ -9,14 +9,23 @@ Public Class JobTests
     Sub Dashboard_lists_press_and_target_set_with_the_last_export_and_search_narrows_it()
         Dim press = Novo_job(12)
         Nova_medicao(press, New JArray, "2026-12-05T08:00:00", "Newest")
+        ' A second target set of the press (a copy of the first), listed after the first, without any export.
+        Dim ts2 = CType(JObject.Parse(Couch("GET", "inkzone-targetsets/_all_docs?include_docs=true"))("rows").Select(Function(r) r("doc")).First(Function(t) t.Value(Of String)("targetset_key") = press & " TS"), JObject)
+        ts2.Remove("_id") : ts2.Remove("_rev") : ts2("targetset_key") = press & " TS2"
+        Couch("POST", "inkzone-targetsets", ts2.ToString)
+        Couch("POST", "inkzone-ctp-export", New JObject From {{"_id", "zz" & press}, {"type", "settings"}, {"machine_name", press}, {"machine_type", "Offset"}, {"targetset_key", press & " TS2"}}.ToString)
         Com_main(Sub(m)
                      Dim d = CType(m.Panel_central.Controls(0), Dashboard)
                      Dim linhas = CType(d.RadGridView1.DataSource, DataTable).Select("machineName = '" & press & "'")
-                     Assert.Single(linhas)
+                     Assert.Equal(2, linhas.Length)
                      Assert.Equal({"Offset", press & " TS", "AM 175", "Newest"}, {linhas(0)("machineType"), linhas(0)("targetset"), linhas(0)("Screening"), linhas(0)("Method")})
                      Assert.Equal(New DateTime(2026, 12, 5, 8, 0, 0), CDate(linhas(0)("LastUpdated")))
-                     d.txt_search.Text = press
+                     Assert.Equal({press & " TS2", ""}, {linhas(1)("targetset"), linhas(1)("Method").ToString})
+                     Assert.NotEqual(New DateTime(2026, 12, 5, 8, 0, 0), CDate(linhas(1)("LastUpdated")))
+                     d.txt_search.Text = press & " TS2"
                      Assert.Equal(1, d.RadGridView1.RowCount)
+                     Clicar(d.RadGridView1, d.RadGridView1.Columns.Count - 1, 0)
+                     Assert.Equal(press & " TS2 - AM 175 - ", m.Panel_central.Controls.OfType(Of TargetSetDet).Single.label_Targetset_value.Text)
                  End Sub)
     End Sub
 
