@@ -70,8 +70,9 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Edit_calibration_takes_the_manual_values_typed_and_recalculates()
-        Dim press = Novo_job(20)
+    Sub Edit_calibration_takes_the_manual_values_typed_and_opens_again_on_the_last_export_of_the_next_job()
+        Dim press = Novo_job(20), com_export = Novo_job(20)
+        Guardar_export(com_export, "2026-12-02T00:00:00", 4)
         Using dialogos As New Dialogos
             dialogos.acao = Sub(f)
                                 Dim editar = CType(f, EditCalibration)
@@ -89,6 +90,19 @@ Public Class JobTests
                          ' x = 40 as with linear, where the old curve now gives 42.
                          Dim linha = job.tabela_C.Select("X = 50")(0)
                          Assert.Equal({52.0, 42.0}, {linha("YCTP_IN"), linha("YCTP_OUT")})
+                         ' The same dialog, opened on a job with an export, starts on its last export.
+                         Dim visto As Object() = Nothing
+                         dialogos.acao = Sub(f)
+                                             Dim editar = CType(f, EditCalibration)
+                                             visto = {editar.drop_tipo_calibracao.SelectedItem.Tag, editar.Grid_Histórico.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("X").Value = 50).Cells("C_Yhistory").Value}
+                                             editar.OK_Button.PerformClick()
+                                         End Sub
+                         Clicar(m.btn_reports)
+                         job = Abrir_job(m, com_export)
+                         job.btn_edit_old.PerformClick()
+                         Assert.Empty(dialogos.textos)
+                         Assert.Equal({"last_updated", 54.0}, visto)
+                         Assert.Equal("last_updated", job.Calibration_Old_Tipo)
                      End Sub)
         End Using
     End Sub

@@ -120,6 +120,7 @@ Module TestSupport
         Public acao As Action(Of Form)
         Public resposta As DialogResult = DialogResult.OK
         Private WithEvents relogio As New Timer With {.Interval = 150, .Enabled = True}
+        Private falha As Runtime.ExceptionServices.ExceptionDispatchInfo
 
         Private Sub relogio_Tick(sender As Object, e As EventArgs) Handles relogio.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -130,7 +131,13 @@ Module TestSupport
                         f.DialogResult = resposta
                     ElseIf acao IsNot Nothing Then
                         relogio.Stop()
-                        acao(f)
+                        Try
+                            acao(f)
+                        Catch ex As Exception
+                            ' A failed step closes the dialog and Dispose throws it, so the test fails instead of waiting.
+                            If falha Is Nothing Then falha = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                            f.DialogResult = resposta
+                        End Try
                         relogio.Start()
                     Else
                         f.DialogResult = resposta
@@ -139,8 +146,19 @@ Module TestSupport
             Next
         End Sub
 
+        ''' <summary>An error that escapes a window is kept, as the program's message box shows it.</summary>
+        Public Sub New()
+            AddHandler Application.ThreadException, AddressOf Erro_escapado
+        End Sub
+
+        Private Sub Erro_escapado(sender As Object, e As Threading.ThreadExceptionEventArgs)
+            textos.Add(e.Exception.Message)
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
+            RemoveHandler Application.ThreadException, AddressOf Erro_escapado
             relogio.Dispose()
+            falha?.Throw()
         End Sub
     End Class
 End Module

@@ -18,7 +18,7 @@ Namespace UI
             mText = text
         End Sub
         Public Property Tag As Object
-        ''' <summary>A disabled item is drawn grey and cannot be chosen.</summary>
+        ''' <summary>A disabled item is drawn grey and cannot be chosen by the user; code may still select it.</summary>
         Public Property Enabled As Boolean = True
         Public Property Text As String
             Get
@@ -47,7 +47,7 @@ Namespace UI
     Public Class RadDropDownList
         Inherits RadControl
         Friend ReadOnly Box As New ComboBox With {.Dock = DockStyle.Fill, .DropDownStyle = ComboBoxStyle.DropDownList, .DrawMode = DrawMode.OwnerDrawFixed}
-        Private last As Integer = -1
+        Private last As Integer = -1, byCode As Boolean
         Public ReadOnly Property Items As RadItemCollection(Of RadListDataItem)
         Public Event SelectedIndexChanged(sender As Object, e As Data.PositionChangedEventArgs)
 
@@ -71,13 +71,14 @@ Namespace UI
                                      End Sub
             AddHandler Box.SelectedIndexChanged, Sub()
                                                      If Box.SelectedIndex = last Then Return
-                                                     ' A disabled item cannot be chosen: the list goes back to the previous choice.
-                                                     If Box.SelectedIndex >= 0 AndAlso Not Items(Box.SelectedIndex).Enabled Then
+                                                     ' A disabled item cannot be chosen by the user (code may select it): the list goes back to the previous choice.
+                                                     If Box.SelectedIndex >= 0 AndAlso Not byCode AndAlso Not Items(Box.SelectedIndex).Enabled Then
                                                          Box.SelectedIndex = last
                                                          Return
                                                      End If
                                                      last = Box.SelectedIndex
-                                                     RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs With {.Position = last})
+                                                     ' The event tells of a choice: a selection cleared (Selected = False, Items.Clear) raises none.
+                                                     If last >= 0 Then RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs With {.Position = last})
                                                  End Sub
         End Sub
 
@@ -86,7 +87,12 @@ Namespace UI
                 Return Box.SelectedIndex
             End Get
             Set(value As Integer)
-                Box.SelectedIndex = value
+                byCode = True
+                Try
+                    Box.SelectedIndex = value
+                Finally
+                    byCode = False
+                End Try
             End Set
         End Property
 
@@ -95,7 +101,7 @@ Namespace UI
                 Return If(Box.SelectedIndex < 0, Nothing, Items(Box.SelectedIndex))
             End Get
             Set(value As RadListDataItem)
-                Box.SelectedIndex = Items.IndexOf(value)
+                SelectedIndex = Items.IndexOf(value)
             End Set
         End Property
     End Class
