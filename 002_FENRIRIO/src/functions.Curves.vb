@@ -135,23 +135,7 @@ Partial Public Module functions
             Criar_Datatable(tabela_history_list, "history_list")
             For Each doc As JToken In Read_Json("History_job", chave_inicio, chave_fim, 200, "")
                 Dim item As List_Exports_from_Database = JsonConvert.DeserializeObject(Of List_Exports_from_Database)(doc.ToString)
-                Dim novalinha As DataRow = tabela_history_list.NewRow
-                novalinha("_rev") = item._rev
-                novalinha("export_ID") = item.export_ID
-                novalinha("export_version") = item.export_version
-                novalinha("targetset_key") = item.targetset_key
-                novalinha("screening") = item.screening
-                novalinha("method") = item.method
-                novalinha("press_name") = item.press_name
-                novalinha("machine_type") = item.machine_type
-                novalinha("timestamp_export") = item.timestamp_export
-                novalinha("timestamp_measure_export") = item.timestamp_measure_export
-                novalinha("currentCalibrationType") = item.currentCalibrationType
-                novalinha("currentCalibrationType_desc") = translation.trans(item.currentCalibrationType)
-                novalinha("calibrated_current_curve_id") = item.calibrated_current_curve_id
-                novalinha("comments") = item.comments
-                novalinha("status") = item.status
-                tabela_history_list.Rows.Add(novalinha)
+                Adicionar_linha_history_list(tabela_history_list, item)
             Next
         Catch ex As Exception
             Return trans("error_reading_database") & vbCrLf & ex.Message

@@ -74,6 +74,28 @@ Partial Public Module functions
         End If
     End Sub
 
+    ''' <summary>Adds one saved export to a table made by Criar_Datatable(table, "history_list").</summary>
+    Public Sub Adicionar_linha_history_list(table As DataTable, item As List_Exports_from_Database)
+        Dim novalinha As DataRow = table.NewRow
+        novalinha("_rev") = item._rev
+        novalinha("export_ID") = item.export_ID
+        novalinha("export_version") = item.export_version
+        novalinha("targetset_key") = item.targetset_key
+        novalinha("screening") = item.screening
+        novalinha("method") = item.method
+        novalinha("press_name") = item.press_name
+        novalinha("machine_type") = item.machine_type
+        novalinha("timestamp_export") = item.timestamp_export
+        novalinha("timestamp_measure_export") = item.timestamp_measure_export
+        novalinha("currentCalibrationType") = item.currentCalibrationType
+        ' The raw type code is kept, and this column holds its translated text for display.
+        novalinha("currentCalibrationType_desc") = translation.trans(item.currentCalibrationType)
+        novalinha("calibrated_current_curve_id") = item.calibrated_current_curve_id
+        novalinha("comments") = item.comments
+        novalinha("status") = item.status
+        table.Rows.Add(novalinha)
+    End Sub
+
     Private Function couchdb_link(caminho As String) As String
         Return My.Settings.CouchDB_serverurl & ":" & My.Settings.CouchDB_serverPort & "/" & caminho
     End Function

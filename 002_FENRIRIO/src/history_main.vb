@@ -51,24 +51,7 @@ Public Class history_main
         ' of them.
         functions.Criar_Datatable(Tabela_History_List_Alll, "history_list")
         For Each item In resultado_Calibration_Zensavik_History_List
-            Dim novalinha As DataRow = Tabela_History_List_Alll.NewRow
-            novalinha("_rev") = item._rev
-            novalinha("export_ID") = item.export_ID
-            novalinha("export_version") = item.export_version
-            novalinha("targetset_key") = item.targetset_key
-            novalinha("screening") = item.screening
-            novalinha("method") = item.method
-            novalinha("press_name") = item.press_name
-            novalinha("machine_type") = item.machine_type
-            novalinha("timestamp_export") = item.timestamp_export
-            novalinha("timestamp_measure_export") = item.timestamp_measure_export
-            novalinha("currentCalibrationType") = item.currentCalibrationType
-            ' The raw type code is kept, and this column holds its translated text for display.
-            novalinha("currentCalibrationType_desc") = translation.trans(item.currentCalibrationType)
-            novalinha("calibrated_current_curve_id") = item.calibrated_current_curve_id
-            novalinha("comments") = item.comments
-            novalinha("status") = item.status
-            Tabela_History_List_Alll.Rows.Add(novalinha)
+            Adicionar_linha_history_list(Tabela_History_List_Alll, item)
         Next
         RadGridView1.DataSource = Tabela_History_List_Alll
         RadGridView1.TableElement.TableHeaderHeight = 50
@@ -138,23 +121,7 @@ Public Class history_main
                 ' reloaded rows.
                 Tabela_History_List_Alll.Clear()
                 For Each item In resultado_Calibration_Zensavik_History_List
-                    Dim novalinha As DataRow = Tabela_History_List_Alll.NewRow
-                    novalinha("_rev") = item._rev
-                    novalinha("export_ID") = item.export_ID
-                    novalinha("export_version") = item.export_version
-                    novalinha("targetset_key") = item.targetset_key
-                    novalinha("screening") = item.screening
-                    novalinha("method") = item.method
-                    novalinha("press_name") = item.press_name
-                    novalinha("machine_type") = item.machine_type
-                    novalinha("timestamp_export") = item.timestamp_export
-                    novalinha("timestamp_measure_export") = item.timestamp_measure_export
-                    novalinha("currentCalibrationType") = item.currentCalibrationType
-                    novalinha("currentCalibrationType_desc") = translation.trans(item.currentCalibrationType)
-                    novalinha("calibrated_current_curve_id") = item.calibrated_current_curve_id
-                    novalinha("comments") = item.comments
-                    novalinha("status") = item.status
-                    Tabela_History_List_Alll.Rows.Add(novalinha)
+                    Adicionar_linha_history_list(Tabela_History_List_Alll, item)
                 Next
 
                 RadGridView1.CurrentRow = Nothing
