@@ -76,7 +76,11 @@ Public Class JobTests
         Using dialogos As New Dialogos
             dialogos.acao = Sub(f)
                                 Dim editar = CType(f, EditCalibration)
-                                editar.drop_tipo_calibracao.Items.First(Function(i) i.Tag = "manual").Selected = True
+                                ' Without exports the user cannot pick History from the list: the choice stays Linear.
+                                Dim tipos = editar.drop_tipo_calibracao.Items
+                                editar.drop_tipo_calibracao.Controls.OfType(Of ComboBox).Single.SelectedIndex = tipos.IndexOf(tipos.First(Function(i) i.Tag = "history"))
+                                Assert.Equal("linear", editar.drop_tipo_calibracao.SelectedItem.Tag)
+                                tipos.First(Function(i) i.Tag = "manual").Selected = True
                                 Assert.True(editar.Grid_Manual.Visible)
                                 For Each linha As DataGridViewRow In editar.Grid_Manual.Rows
                                     linha.Cells("C_YManual").Value = linha.Cells("X").Value + 2
