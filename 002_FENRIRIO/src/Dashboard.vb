@@ -201,6 +201,7 @@ Public Class Dashboard
         response = CType(request.GetResponse, HttpWebResponse)
         Dim reader As StreamReader = New StreamReader(response.GetResponseStream())
         Dim rawresp = reader.ReadToEnd()
+        response.Close()
         Dim o As JObject = JObject.Parse(rawresp)
         ' The response body must be a JSON object with a "rows" array, and each element is
         ' returned as a separate token.
@@ -251,7 +252,7 @@ Public Class Dashboard
         If (Not searchvalue Is Nothing) Then
             ' Wraps the escaped term in * so it matches anywhere in the field. For example, "a*b"
             ' becomes "*a[*]b*". The column names here must match those added to the table.
-            CType(RadGridView1.DataSource, DataTable).DefaultView.RowFilter = String.Format("targetset LIKE '{0}' OR machineName LIKE '{0}' OR machineType LIKE '{0}' ", "*" & EscapeLikeValue(txt_search.Text) & "*")
+            CType(RadGridView1.DataSource, DataTable).DefaultView.RowFilter = String.Format("targetset LIKE '{0}' OR machineName LIKE '{0}' OR machineType LIKE '{0}' ", "*" & EscapeLikeValue(searchvalue) & "*")
 
         End If
     End Sub

@@ -258,7 +258,7 @@ Public Class EditCalibration
 
             If drop_tipo_calibracao.SelectedItem.Tag = "last_updated" Or drop_tipo_calibracao.SelectedItem.Tag = "history" Then ' apanho o caso da historica
 
-                For Each Item In drop_historico.Items
+                For Each Item In drop_tipo_calibracao.Items
                     If Item.Tag = "linear" Then ' para ficar selecionado a que estiver ativada
                         Item.Selected = True
                     Else

@@ -6,7 +6,9 @@ Public Class Login
     Private Sub TableLayoutPanel_central_CellPaint(sender As Object, e As TableLayoutCellPaintEventArgs) Handles TableLayoutPanel_central.CellPaint
         Select Case e.Row
             Case 0
-                e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(151, 151, 154)), e.CellBounds)
+                Using brush As New SolidBrush(Color.FromArgb(151, 151, 154))
+                    e.Graphics.FillRectangle(brush, e.CellBounds)
+                End Using
             Case Else
         End Select
     End Sub

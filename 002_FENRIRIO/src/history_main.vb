@@ -141,11 +141,12 @@ Public Class history_main
         ' Grid-level filters are dropped so that only the DataView RowFilter below decides which
         ' rows show.
         RadGridView1.FilterDescriptors.Clear()
-        If txt_search.Text.ToString.Trim Is Nothing Then
+        If txt_search.Text.ToString.Trim = "" Then
+            CType(RadGridView1.DataSource, DataTable).DefaultView.RowFilter = ""
             Exit Sub
         End If
         Dim termo As New StringBuilder
-        For Each ch As Char In txt_search.Text
+        For Each ch As Char In txt_search.Text.Trim
             ' These are LIKE wildcard and bracket characters in a RowFilter, so each is wrapped in
             ' brackets to match literally. For example, "50%" becomes "50[%]" and the filter
             ' pattern becomes "*50[%]*".

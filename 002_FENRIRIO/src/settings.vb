@@ -185,6 +185,11 @@ Public Class Settings
             Exit Sub
         End If
 
+        If Me.drop_format.SelectedItem Is Nothing Then
+            MessageBox.Show(translation.trans("export_format_not_defined"), translation.trans("validation_failed"), MessageBoxButtons.OK)
+            Exit Sub
+        End If
+
 
         My.Settings.CouchDB_serverurl = Me.txt_database_url.Text.ToString
         My.Settings.CouchDB_serverPort = Me.txt_database_port.Text.ToString
@@ -199,7 +204,7 @@ Public Class Settings
         My.Settings.color_calibration_new = color_to_argb_string(Me.color_calibration_new.Value)
 
 
-        ' Both dropdowns need a selected item here. SelectedItem is Nothing when none is selected.
+        ' The language dropdown needs a selected item here. SelectedItem is Nothing when none is selected.
         My.Settings.export_format = Me.drop_format.SelectedItem.Tag
         My.Settings.export_folder = Me.txt_export_path.Text
         My.Settings.language = Me.drop_language.SelectedItem.Tag
@@ -301,6 +306,7 @@ Public Class Settings
         If dialog.ShowDialog() = CommonFileDialogResult.Ok Then
             Me.txt_export_path.Text = dialog.FileName
         End If
+        dialog.Dispose()
 
 
     End Sub

@@ -22,7 +22,7 @@ Public Class JobTests
                      Assert.Equal(New DateTime(2026, 12, 5, 8, 0, 0), CDate(linhas(0)("LastUpdated")))
                      Assert.Equal({press & " TS2", ""}, {linhas(1)("targetset"), linhas(1)("Method").ToString})
                      Assert.NotEqual(New DateTime(2026, 12, 5, 8, 0, 0), CDate(linhas(1)("LastUpdated")))
-                     d.txt_search.Text = press & " TS2"
+                     d.txt_search.Text = press & " TS2 "
                      Assert.Equal(1, d.RadGridView1.RowCount)
                      Clicar(d.RadGridView1, d.RadGridView1.Columns.Count - 1, 0)
                      Assert.Equal(press & " TS2 - AM 175 - ", m.Panel_central.Controls.OfType(Of TargetSetDet).Single.label_Targetset_value.Text)
@@ -150,12 +150,16 @@ Public Class JobTests
         Dim id = Guid.NewGuid
         Assert.Equal("OK", Write_Json("export_couchdb", JsonConvert.SerializeObject(New Export_to_couch With {
             .export_ID = id, .press_name = press, .targetset_key = "TS", .screening = "AM", .timestamp_export = Now, .currentCalibrationType = "linear"})))
+        ' An export without press, target set, machine type or screening.
+        Assert.Equal("OK", Write_Json("export_couchdb", JsonConvert.SerializeObject(New Export_to_couch With {.export_ID = Guid.NewGuid, .timestamp_export = Now, .currentCalibrationType = "linear"})))
         Using dialogos As New Dialogos
             Com_main(Sub(m)
                          Clicar(m.btn_history)
                          Dim historia = CType(m.Panel_central.Controls(0), history_main)
                          Dim tabela = CType(historia.RadGridView1.DataSource, DataTable)
-                         historia.txt_search.Text = press
+                         historia.txt_search.Text = " "
+                         Assert.Equal(tabela.Rows.Count, historia.RadGridView1.RowCount)
+                         historia.txt_search.Text = press & " "
                          Assert.Equal(1, historia.RadGridView1.RowCount)
                          Assert.Equal("Linear", tabela.DefaultView(0)("currentCalibrationType_desc"))
                          Clicar(historia.RadGridView1, historia.RadGridView1.Columns("Delete").Index, 0)
@@ -188,6 +192,13 @@ Public Class JobTests
                          Assert.Equal("5999", config.CouchDB_serverPort)
                          Assert.StartsWith(trans("disconnected") & " (", s.label_connection_test.Text)
                          Assert.False(m.btn_reports.Enabled)
+                         ' A stored format that no active format matches: Save asks for one instead of failing.
+                         config.export_format = "PDF"
+                         m.btn_settings.PerformClick()
+                         s = CType(m.Panel_central.Controls(0), Settings)
+                         config.export_format = "TXT"
+                         s.RadButton1.PerformClick()
+                         Assert.Equal(trans("export_format_not_defined"), dialogos.textos.Last)
                      End Sub)
             config.Save()
         End Using

@@ -8,6 +8,7 @@ Namespace Dialogs
     End Enum
 
     Public Class CommonOpenFileDialog
+        Implements IDisposable
         Public Property InitialDirectory As String
         ''' <summary>True: a FolderBrowserDialog picks a folder; False: an OpenFileDialog picks a file.</summary>
         Public Property IsFolderPicker As Boolean
@@ -26,5 +27,9 @@ Namespace Dialogs
             End If
             Return CommonFileDialogResult.Cancel
         End Function
+
+        ''' <summary>The Windows dialogs above are released after each ShowDialog, so nothing is left to free.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 End Namespace
