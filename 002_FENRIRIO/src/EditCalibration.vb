@@ -96,7 +96,7 @@ Public Class EditCalibration
 
     End Sub
 
-    Private Sub EditCalibrationOld_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub EditCalibration_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Height = 200
 
@@ -357,7 +357,7 @@ Public Class EditCalibration
 
     End Sub
 
-    Private Sub Login_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub EditCalibration_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
     End Sub
 
@@ -451,17 +451,17 @@ Public Class EditCalibration
 
             ' tenho de carregar o valor da curva para a grid_histórico
             Dim list_Json_tokens_last_updated As IList(Of JToken) = functions.Read_Json("History_object", "", "", 20, drop_historico.SelectedItem.Tag)
-            Dim historico_list_data_vector As New List(Of SavedDataFromFatabase)
+            Dim historico_list_data_vector As New List(Of SavedDataFromDatabase)
 
             For Each item As JToken In list_Json_tokens_last_updated
 
-                Dim single_import_info As SavedDataFromFatabase = JsonConvert.DeserializeObject(Of SavedDataFromFatabase)(item.ToString())
+                Dim single_import_info As SavedDataFromDatabase = JsonConvert.DeserializeObject(Of SavedDataFromDatabase)(item.ToString())
                 historico_list_data_vector.Add(single_import_info)
 
             Next
 
 
-            For Each Data As SavedDataFromFatabase In historico_list_data_vector
+            For Each Data As SavedDataFromDatabase In historico_list_data_vector
 
                 'ir buscar as cores e os valores e por na tabela
 

@@ -122,7 +122,7 @@ Public Class Export_to_couch
     Public colors As New List(Of ExportColors)
 End Class
 
-Public Class SavedDataFromFatabase
+Public Class SavedDataFromDatabase
     Inherits Export_to_couch
 End Class
 

@@ -433,16 +433,16 @@ Partial Public Class TargetSetDet
             Call Calc_curve_Update_Linear(tabela_C, tabela_M, tabela_Y, tabela_K)
         ElseIf Calibration_Old_Tipo = "last_updated" Then
             Dim JObjects As IList(Of JToken) = Read_Json("History_object", "", "", 20, Calibration_Old_ID)
-            Dim players As List(Of SavedDataFromFatabase) = New List(Of SavedDataFromFatabase)()
-            ' Each token is turned back into a SavedDataFromFatabase through its JSON text.
+            Dim saved_exports As List(Of SavedDataFromDatabase) = New List(Of SavedDataFromDatabase)()
+            ' Each token is turned back into a SavedDataFromDatabase through its JSON text.
             For Each JObj As JToken In JObjects
-                Dim player As SavedDataFromFatabase = JsonConvert.DeserializeObject(Of SavedDataFromFatabase)(JObj.ToString)
-                players.Add(player)
+                Dim saved_export As SavedDataFromDatabase = JsonConvert.DeserializeObject(Of SavedDataFromDatabase)(JObj.ToString)
+                saved_exports.Add(saved_export)
             Next
             ' tabela_calibracao_history must be filled with every colour's saved absolute curve
             ' before Calc_curve_Update_LastUpdated reads it.
-            For Each User As SavedDataFromFatabase In players
-                For Each z In User.colors
+            For Each saved_export As SavedDataFromDatabase In saved_exports
+                For Each z In saved_export.colors
                     calibration_new_history_curva_para_tabela(tabela_calibracao_history, z.color, z.calculated_calibration_new_absol)
                 Next
             Next

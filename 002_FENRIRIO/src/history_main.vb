@@ -8,7 +8,7 @@ Imports System.Text
 
 Public Class history_main
 
-    Dim Tabela_History_List_Alll As New DataTable
+    Dim Tabela_History_List_All As New DataTable
 
     Dim table As New DataTable
     Public public_mensagem_erro_value As String
@@ -30,7 +30,7 @@ Public Class history_main
             public_mensagem_erro_value = value
         End Set
     End Property
-    Private Sub hitory_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub history_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Main.Label_Top_Panel.Text = "| " & translation.trans("history_main")
         ' A message passed to the constructor is shown once, when the control loads, and only if
@@ -42,18 +42,18 @@ Public Class history_main
 
         Dim IList_LD_History_List As IList(Of JToken) = Read_Json("History_List_All", "", "", 200, "")
         Dim resultado_Calibration_Zensavik_History_List As IList(Of List_Exports_from_Database) = New List(Of List_Exports_from_Database)()
-        For Each coisa In IList_LD_History_List
-            Dim Calibration As List_Exports_from_Database = JsonConvert.DeserializeObject(Of List_Exports_from_Database)(coisa.ToString)
+        For Each export_token In IList_LD_History_List
+            Dim Calibration As List_Exports_from_Database = JsonConvert.DeserializeObject(Of List_Exports_from_Database)(export_token.ToString)
             resultado_Calibration_Zensavik_History_List.Add(Calibration)
         Next
 
         ' The loop below writes columns by name, so the schema built here must contain every one
         ' of them.
-        functions.Criar_Datatable(Tabela_History_List_Alll, "history_list")
+        functions.Criar_Datatable(Tabela_History_List_All, "history_list")
         For Each item In resultado_Calibration_Zensavik_History_List
-            Adicionar_linha_history_list(Tabela_History_List_Alll, item)
+            Adicionar_linha_history_list(Tabela_History_List_All, item)
         Next
-        RadGridView1.DataSource = Tabela_History_List_Alll
+        RadGridView1.DataSource = Tabela_History_List_All
         RadGridView1.TableElement.TableHeaderHeight = 50
 
         For Each col As GridViewDataColumn In Me.RadGridView1.Columns
@@ -91,7 +91,7 @@ Public Class history_main
     End Sub
 
 
-    Private Sub grid_MouseHover(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RadGridView1.MouseMove
+    Private Sub RadGridView1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RadGridView1.MouseMove
 
     End Sub
 
@@ -112,16 +112,16 @@ Public Class history_main
 
 
                 Dim resultado_Calibration_Zensavik_History_List As IList(Of List_Exports_from_Database) = New List(Of List_Exports_from_Database)()
-                For Each coisa In IList_LD_History_List
-                    Dim Calibration As List_Exports_from_Database = JsonConvert.DeserializeObject(Of List_Exports_from_Database)(coisa.ToString)
+                For Each export_token In IList_LD_History_List
+                    Dim Calibration As List_Exports_from_Database = JsonConvert.DeserializeObject(Of List_Exports_from_Database)(export_token.ToString)
                     resultado_Calibration_Zensavik_History_List.Add(Calibration)
                 Next
                 ' Rows are cleared rather than a new table being created, so the grid stays bound
                 ' and the current search RowFilter on the default view still applies to the
                 ' reloaded rows.
-                Tabela_History_List_Alll.Clear()
+                Tabela_History_List_All.Clear()
                 For Each item In resultado_Calibration_Zensavik_History_List
-                    Adicionar_linha_history_list(Tabela_History_List_Alll, item)
+                    Adicionar_linha_history_list(Tabela_History_List_All, item)
                 Next
 
                 RadGridView1.CurrentRow = Nothing

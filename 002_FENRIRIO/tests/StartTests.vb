@@ -2,7 +2,7 @@ Public Class StartTests
 
     <Fact>
     Sub Splash_shows_the_version_and_Main_opens_the_dashboard()
-        Using splash As New FENRIRIO_Spash
+        Using splash As New FENRIRIO_Splash
             splash.Show()
             Assert.Equal("Version 1.0.0", splash.Version.Text)
         End Using

@@ -26,7 +26,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>
         Protected Overrides Sub OnCreateSplashScreen()
-            Me.SplashScreen = Global.FENRIRIO.FENRIRIO_Spash
+            Me.SplashScreen = Global.FENRIRIO.FENRIRIO_Splash
         End Sub
     End Class
 End Namespace

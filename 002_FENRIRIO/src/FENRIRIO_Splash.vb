@@ -1,8 +1,8 @@
 Imports log4net
 
-Public NotInheritable Class FENRIRIO_Spash
+Public NotInheritable Class FENRIRIO_Splash
 
-    Private Sub SplashScreen1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FENRIRIO_Splash_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         If My.Application.Info.Title = "" Then
 
