@@ -233,9 +233,7 @@ Public Class Dashboard
         ' Dock is set only when the added control's Name is "TargetSetDet".
         For Each obj As Control In Main.Panel_central.Controls
             If obj.Name = "TargetSetDet" Then
-                Dim obj2 As TargetSetDet
-                obj2 = obj
-                obj2.Dock = DockStyle.Fill
+                obj.Dock = DockStyle.Fill
 
             End If
         Next
@@ -248,7 +246,7 @@ Public Class Dashboard
         ' visible.
         RadGridView1.FilterDescriptors.Clear()
 
-        Dim searchvalue As Object = txt_search.Text.ToString().Trim()
+        Dim searchvalue As String = txt_search.Text.Trim()
         If (Not searchvalue Is Nothing) Then
             ' Wraps the escaped term in * so it matches anywhere in the field. For example, "a*b"
             ' becomes "*a[*]b*". The column names here must match those added to the table.

@@ -192,8 +192,6 @@ Public Class EditCalibration
         Grid_Histórico.CurrentRow = Nothing
         Grid_Histórico.ClearSelection()
 
-        Dim colx As GridViewDecimalColumn = TryCast(Me.Grid_Manual.Columns("X"), GridViewDecimalColumn)
-
         ' These visibility and height settings repeat drop_tipo_calibracao_SelectedIndexChanged
         ' and must stay in step with it. That handler also refills drop_historico, which is done
         ' separately below.

@@ -50,7 +50,7 @@ Public Class Login
 
         ' A match sets DialogResult to OK, and the box is cleared so a reused dialog shows no old
         ' text. A mismatch keeps the form open with focus back in the box.
-        If My.Settings.Settings_password = txt_password.Text.ToString Then
+        If My.Settings.Settings_password = txt_password.Text Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             txt_password.Text = ""
             Me.Close()

@@ -27,8 +27,8 @@ Partial Public Class TargetSetDet
     Private Sub Barra_SelectedPageChanged(sender As Object, e As EventArgs) Handles Barra.SelectedPageChanged
 
 
-        ' Assumes a page is selected. Casting Nothing gives Nothing, and reading Name then throws.
-        If CType(CType(Barra.SelectedPage, RadPageViewPage), Control).Name = "Summary" Then
+        ' Assumes a page is selected. With none, reading Name throws.
+        If Barra.SelectedPage.Name = "Summary" Then
 
             ' Only the page named Summary uses the job_view help topic. Any other page, including
             ' one added later, gets separation.
@@ -48,7 +48,7 @@ Partial Public Class TargetSetDet
 
         ' The page Name, not its display text, selects the Case below. A name other than C, M, Y,
         ' K or Summary matches no Case, so only the refreshes run.
-        Dim current_tab As String = CType(CType(Barra.SelectedPage, RadPageViewPage), Control).Name
+        Dim current_tab As String = Barra.SelectedPage.Name
         Dim item_checked As Boolean
         ' The tag must be one of the strings that mostrar_esconder_colunas_grafico tests, or the
         ' charts do not change.

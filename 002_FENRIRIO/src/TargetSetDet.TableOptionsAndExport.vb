@@ -13,7 +13,7 @@ Partial Public Class TargetSetDet
 
         ' The handler works from whichever tab is selected, so its Select Case only matches when
         ' the selected page is named "C", "M", "Y" or "K".
-        Dim page_Selected = CType(Barra.SelectedPage, Control).Name '"C, M, Y, K"
+        Dim page_Selected = Barra.SelectedPage.Name '"C, M, Y, K"
         Dim checkstate As Boolean
         ' Only a fully checked item shows a column. Off and any other toggle state hide it.
         If e.Item.CheckState = ToggleState.On Then
@@ -289,7 +289,6 @@ Partial Public Class TargetSetDet
     ''' </summary>
     Public Function Export_Curves_to_Couch() As String
         Dim couch_export As New Export_to_couch
-        Dim export_color As New ExportColors
         ' A new Guid each time means every export becomes its own record rather than replacing an
         ' earlier one.
         couch_export.export_ID = Guid.NewGuid
@@ -316,8 +315,6 @@ Partial Public Class TargetSetDet
         couch_export.colors.Add(Export_Curves_to_Couch_detail_individual_color("Yellow"))
 
         Dim export_json As String = JsonConvert.SerializeObject(couch_export, Formatting.Indented)
-        Dim file_name = Write_Json("export_couchdb", export_json)
-
-        Return file_name
+        Return Write_Json("export_couchdb", export_json)
     End Function
 End Class

@@ -141,7 +141,7 @@ Public Class history_main
         ' Grid-level filters are dropped so that only the DataView RowFilter below decides which
         ' rows show.
         RadGridView1.FilterDescriptors.Clear()
-        If txt_search.Text.ToString.Trim = "" Then
+        If txt_search.Text.Trim = "" Then
             CType(RadGridView1.DataSource, DataTable).DefaultView.RowFilter = ""
             Exit Sub
         End If

@@ -191,11 +191,11 @@ Public Class Settings
         End If
 
 
-        My.Settings.CouchDB_serverurl = Me.txt_database_url.Text.ToString
-        My.Settings.CouchDB_serverPort = Me.txt_database_port.Text.ToString
+        My.Settings.CouchDB_serverurl = Me.txt_database_url.Text
+        My.Settings.CouchDB_serverPort = Me.txt_database_port.Text
 
 
-        My.Settings.Settings_password = Me.txt_password_1.Text.ToString
+        My.Settings.Settings_password = Me.txt_password_1.Text
 
 
         My.Settings.color_target = color_to_argb_string(Me.color_target.Value)
